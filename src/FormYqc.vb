@@ -304,10 +304,10 @@ Public Class FormYqc
         '終了
         'ボタンコントロールを有効に
         For Each ctl In Me.Controls
-            ' This enables every control, ButtonExec and NumericUpDownYear included, whatever
-            ' their state was before the run.
             ctl.Enabled = True
         Next ctl
+        ' The year box follows 年指定 again, as in CheckBoxIsYearSelect_CheckedChanged.
+        Me.NumericUpDownYear.Enabled = Me.CheckBoxIsYearSelect.Checked
 
     End Sub
 
