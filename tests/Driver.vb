@@ -1,5 +1,3 @@
-Imports System.Text.RegularExpressions
-
 ''' <summary>
 ''' Drives the program as a user does: modal dialogs are answered from a timer on the UI thread,
 ''' logs are written in the program's fixed-width layout and reports are read back.
