@@ -313,6 +313,7 @@ Public Class FormYqc
 
     Private Sub Yqc()
 
+        Dim reader As System.IO.StreamReader
         Try
             'テキストログアイテムの設定
             Dim log As New HamlogText
@@ -328,7 +329,6 @@ Public Class FormYqc
             Dim block As Integer
             Dim writer As System.IO.StreamWriter
             Dim fs As System.IO.FileStream
-            Dim reader As System.IO.StreamReader
             Dim fs2 As System.IO.FileStream
             Dim data As String
 
@@ -553,6 +553,9 @@ Public Class FormYqc
 
         Catch ex As Exception
             MessageBox.Show(ex.ToString(), "エラーが発生しました", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            ' A bad record throws inside the read loop, so the log file is also closed here.
+            If Not reader Is Nothing Then reader.Close()
         End Try
 
     End Sub
