@@ -450,11 +450,11 @@ Public Class FormYqc
                         writer.WriteLine("</tr>")
                     End If
 
-                    ' Band rows 1..16 take their labels from BnadList(iBand - 1). Row 17 is the
+                    ' Band rows 1..16 take their labels from BandList(iBand - 1). Row 17 is the
                     ' all-band total row.
                     For iBand = 1 To 17
                         If iBand < 17 Then
-                            writer.Write("<tr><th abbr=""{0}"" class=""band"">{0}", log.BnadList(iBand - 1))
+                            writer.Write("<tr><th abbr=""{0}"" class=""band"">{0}", log.BandList(iBand - 1))
                         Else
                             writer.Write("<tr><th abbr=""TOTAL""  class=""totaldate"">Total")
                         End If
@@ -514,7 +514,7 @@ Public Class FormYqc
 
                 For iBand = 1 To 17 'b
                     If iBand < 17 Then
-                        writer.Write("<tr><th abbr=""{0}"" class=""band"">{0}", log.BnadList(iBand - 1))
+                        writer.Write("<tr><th abbr=""{0}"" class=""band"">{0}", log.BandList(iBand - 1))
                     Else
                         writer.Write("<tr><th abbr=""TOTAL"" class=""totaldate"">TOTAL")
                     End If

@@ -23,7 +23,7 @@ Public Class HamlogText
     ''' count must stay in step with LogItem and with the record layout.
     ''' </summary>
     Dim LogItemLength() As Integer = {7, 3, 6, 6, 7, 3, 12, 3, 6, 4, 1, 3, 3, 28, 54, 54}
-    Public ReadOnly BnadList() As String = {"1.9", "3.5", "7", "10", "14", "18", "21", "24", "28", "50", "144", "430", "1200", "2400", "5600", "etc"}
+    Public ReadOnly BandList() As String = {"1.9", "3.5", "7", "10", "14", "18", "21", "24", "28", "50", "144", "430", "1200", "2400", "5600", "etc"}
     Dim noOfLogItemValue As Integer = LogItemLength.Length
 
     ReadOnly Property NoOfLogItem() As Integer
@@ -52,7 +52,7 @@ Public Class HamlogText
     End Function
 
     ''' <summary>
-    ''' Returns a 1-based position in BnadList, so subtract one to index it. 16 means "etc". The
+    ''' Returns a 1-based position in BandList, so subtract one to index it. 16 means "etc". The
     ''' order of tests matters: "144" and "145" must skip the 14 test to reach 11, and "24.9"
     ''' gives 8 while "2400" gives 14.
     ''' </summary>
