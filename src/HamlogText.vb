@@ -97,7 +97,6 @@ Public Class HamlogText
 
     Public Function GetDateTime(ByVal _date As String, ByVal time As String, ByVal tz As String) As DateTime
         Dim dd, hh, mm, year, month As Integer
-        Dim timeDiff As New TimeSpan(9, 0, 0)
         Dim ret As DateTime
 
         ' The date is yyMMdd and the time is HHmm. Text that is not digits throws.
