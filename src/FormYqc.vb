@@ -317,7 +317,7 @@ Public Class FormYqc
         Try
             'テキストログアイテムの設定
             Dim log As New HamlogText
-            Dim logItem(log.NoOfLogItem - 1) As String
+            Dim logItems(log.NoOfLogItem - 1) As String
 
             '被集計期間の取得
             Dim beginYear As Integer = 2049
@@ -343,12 +343,12 @@ Public Class FormYqc
 
             While Not reader.EndOfStream
                 data = reader.ReadLine
-                logItem = log.SplitLogItem(data)
+                logItems = log.SplitLogItem(data)
 
                 'データ分析
                 Dim iBand As Integer
-                iBand = log.BandDecode(logItem(4))
-                st = log.GetYearMonth(logItem(8), logItem(9), logItem(10))
+                iBand = log.BandDecode(logItems(LogItem.freq))
+                st = log.GetYearMonth(logItems(LogItem._date), logItems(LogItem.time), logItems(LogItem.tz))
 
 
                 ' The year test is grouped in parentheses so AndAlso applies the mode test to both
@@ -357,7 +357,7 @@ Public Class FormYqc
                 If (Not CheckBoxIsYearSelect.Checked _
                     Or (CheckBoxIsYearSelect.Checked _
                         And NumericUpDownYear.Value = st.Year)) _
-                    AndAlso Regex.IsMatch(logItem(5), selectModeRegex) Then
+                    AndAlso Regex.IsMatch(logItems(LogItem.mode), selectModeRegex) Then
 
                     'データ集計
                     If st.Year < beginYear Then
